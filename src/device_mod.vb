@@ -74,13 +74,13 @@ Module device_mod
             With Form1
                 ' Offsets here are the addresses above doubled; for example, STATIC_ANGLE_ADDR
                 ' &H10 = 16 gives 32.
-                .StaticAngle.Text = (Convert16StrToDec(dataString.Substring(32, 4))) / 10
-                .RevLimit1.Text = Convert16StrToDec(dataString.Substring(36, 4))
-                .RevLimit2.Text = Convert16StrToDec(dataString.Substring(40, 4))
-                .DelayComp.Text = ConvertStrToDec(dataString.Substring(44, 2))
-                .IgnitionMap.Text = ConvertStrToDec(dataString.Substring(46, 2))
-                .NrIgnPointsMap1.Text = ConvertStrToDec(dataString.Substring(48, 2))
-                .NrIgnPointsMap2.Text = ConvertStrToDec(dataString.Substring(50, 2))
+                .StaticAngle.Value = (Convert16StrToDec(dataString.Substring(32, 4))) / 10
+                .RevLimit1.Value = Convert16StrToDec(dataString.Substring(36, 4))
+                .RevLimit2.Value = Convert16StrToDec(dataString.Substring(40, 4))
+                .DelayComp.Value = ConvertStrToDec(dataString.Substring(44, 2))
+                .IgnitionMap.Value = ConvertStrToDec(dataString.Substring(46, 2))
+                .NrIgnPointsMap1.Value = ConvertStrToDec(dataString.Substring(48, 2))
+                .NrIgnPointsMap2.Value = ConvertStrToDec(dataString.Substring(50, 2))
 
                 ' 26 is ANGLE_ADDR and 56 is the start of map 2 angles; 86 is REV_ADDR and 116 is
                 ' the start of map 2 RPM.
@@ -90,19 +90,19 @@ Module device_mod
                 ShowRpmArray(.Ign2Rpm, 15, 116, dataString)
 
                 ' Advance is the only one-byte value read as signed, so it can be negative.
-                .Advance.Text = ConvertStrToSignedDec(dataString.Substring(292, 2)) / 10
+                .Advance.Value = ConvertStrToSignedDec(dataString.Substring(292, 2)) / 10
                 .MapSwitch.Checked = (ConvertStrToDec(dataString.Substring(294, 2)) <> 0)
                 .KickbackEnable.Checked = (ConvertStrToDec(dataString.Substring(296, 2)) <> 0)
-                .LobeLength.Text = (Convert16StrToDec(dataString.Substring(298, 4))) / 10
-                .MinStartingRpm.Text = Convert16StrToDec(dataString.Substring(302, 4))
-                .StartingRetard.Text = (Convert16StrToDec(dataString.Substring(306, 4))) / 10
+                .LobeLength.Value = (Convert16StrToDec(dataString.Substring(298, 4))) / 10
+                .MinStartingRpm.Value = Convert16StrToDec(dataString.Substring(302, 4))
+                .StartingRetard.Value = (Convert16StrToDec(dataString.Substring(306, 4))) / 10
                 .Gpo1Invert.Checked = (ConvertStrToDec(dataString.Substring(310, 2)) <> 0)
-                .Gpo1Rpm1.Text = Convert16StrToDec(dataString.Substring(312, 4))
-                .Gpo1Rpm2.Text = Convert16StrToDec(dataString.Substring(316, 4))
+                .Gpo1Rpm1.Value = Convert16StrToDec(dataString.Substring(312, 4))
+                .Gpo1Rpm2.Value = Convert16StrToDec(dataString.Substring(316, 4))
                 .ComboGPO1.SelectedIndex = ConvertStrToDec(dataString.Substring(320, 2))
                 .ChargeBoost.Checked = (ConvertStrToDec(dataString.Substring(322, 2)) <> 0)
-                .PulsesPerRev.Text = ConvertStrToDec(dataString.Substring(324, 2))
-                .TriggerMode.Text = ConvertStrToDec(dataString.Substring(326, 2))
+                .PulsesPerRev.Value = ConvertStrToDec(dataString.Substring(324, 2))
+                .TriggerMode.Value = ConvertStrToDec(dataString.Substring(326, 2))
 
             End With
         Catch

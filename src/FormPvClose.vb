@@ -3,4 +3,8 @@
 ''' </summary>
 Friend Class FormPvClose
 
+    Private Sub ButtonOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOk.Click, ButtonCancel.Click
+        Close()
+    End Sub
+
 End Class

@@ -12,13 +12,13 @@ gcc -shared -fPIC -o bin/ptyioctl.so ptyioctl.c -ldl
 export LD_PRELOAD=$PWD/bin/ptyioctl.so
 if ! { [ -f $PIDS ] && kill -0 $(cat $PIDS) 2>/dev/null; }; then
     dotnet build unit -o bin/unit -nologo -v q >/dev/null
-    socat pty,link=$PORT,raw,echo=0 pty,link=$PORT-unit,raw,echo=0 &
+    socat pty,link=$PORT,raw,echo=0 pty,link=$PORT-unit,raw,echo=0 >/dev/null &
     echo $! > $PIDS
     while [ ! -e $PORT ] || [ ! -e $PORT-unit ]; do sleep 0.1; done
     # Holds the program side open, so that the link stays up between two runs of the program.
-    sleep infinity 3<>$PORT &
+    sleep infinity 3<>$PORT >/dev/null &
     echo $! >> $PIDS
-    mono bin/unit/Unit.exe $PORT-unit $UNIT_CODE &
+    mono bin/unit/Unit.exe $PORT-unit $UNIT_CODE >/dev/null &
     echo $! >> $PIDS
     until ls -l /proc/$!/fd | grep -q "$(readlink -f $PORT-unit)"; do sleep 0.1; done
 fi

@@ -42,7 +42,7 @@ Public Class Form1
         AVR_SetAddress(READ_PROTECT_ADDR)
         If AVR_ReadEeprom() = 1 Then
             Dim password As String = InputBox("Password:", "Password protected")
-            If password.Length = 0 OrElse password.PadRight(8) <> ReadPasswordFromAvr() Then
+            If password.PadRight(8) <> ReadPasswordFromAvr() Then
                 MsgBox("Wrong password.", MsgBoxStyle.OkOnly, "Error!")
                 Exit Sub
             End If

@@ -20,7 +20,7 @@ if ! { [ -f $PIDS ] && kill -0 $(cat $PIDS) 2>/dev/null; }; then
     echo $! >> $PIDS
     mono bin/unit/Unit.exe $PORT-unit $UNIT_CODE >/dev/null &
     echo $! >> $PIDS
-    until ls -l /proc/$!/fd | grep -q "$(readlink -f $PORT-unit)"; do sleep 0.1; done
+    until ls -l /proc/$!/fd 2>/dev/null | grep -q "$(readlink -f $PORT-unit)"; do sleep 0.1; done
 fi
 cd - >/dev/null
 [ $# -eq 0 ] || exec "$@"

@@ -9,9 +9,7 @@ Module Unit
         Dim deviceCode As Integer = If(args.Length > 1, CInt(args(1)), &H215)
         Dim port As New System.IO.Ports.SerialPort(args(0), 19200)
 
-        For i As Integer = 0 To 511
-            eeprom(i) = &HFF
-        Next
+        EraseEeprom(eeprom)
         port.Open()
         Do
             Select Case Chr(port.ReadByte())
@@ -27,16 +25,18 @@ Module Unit
                     addr += 1
                     port.Write("K")
                 Case "C"
-                    If port.ReadByte() = 5 Then
-                        For i As Integer = 0 To 511
-                            eeprom(i) = &HFF
-                        Next
-                    End If
+                    If port.ReadByte() = 5 Then EraseEeprom(eeprom)
                     port.Write("K")
                 Case "D"
                     port.Write(New Byte() {deviceCode >> 8, deviceCode And &HFF}, 0, 2)
             End Select
         Loop
+    End Sub
+
+    Private Sub EraseEeprom(ByVal eeprom() As Byte)
+        For i As Integer = 0 To eeprom.Length - 1
+            eeprom(i) = &HFF
+        Next
     End Sub
 
 End Module

@@ -241,7 +241,7 @@ Public Class ClassDrawIgnMap
             If i = 2 Then num.Value = 40
             If i = 3 Then num.Value = 50
             If i = 4 Then num.Value = 60
-            If i = 5 Then num.Value = 50
+            If i = 5 Then num.Value = 65
             If i = 6 Then num.Value = 70
             If i = 7 Then num.Value = 100
             Temp.Add(num)

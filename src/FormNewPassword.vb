@@ -11,7 +11,7 @@ Public Class FormNewPassword
         Form1.LabelPasswordProtected.Visible = True
         Form1.EnablePasswordMenu.Text = "Disable Password"
         'write to eeprom
-        AVR_SetAddress(502) '1F6
+        AVR_SetAddress(READ_PROTECT_ADDR)
         ' EEPROM byte 502 is set to 1 after the password write; FormPasswordDisable clears it to
         ' 0.
         AVR_WriteEeprom(1)

@@ -5,7 +5,7 @@ Public Class FormPasswordDisable
         ' sets to 1.
         AVR_SendCommand(5)
         'EEPROM commands
-        AVR_SetAddress(502)
+        AVR_SetAddress(READ_PROTECT_ADDR)
         AVR_WriteEeprom(0)
         Form1.EnablePasswordMenu.Text = "Enable Password"
         Form1.LabelPasswordProtected.Visible = False

@@ -45,7 +45,6 @@ Module device_mod
 
     Private Sub ShowAngleArray(ByVal array As ClassDrawIgnMap, ByVal NrOfControls As Integer, ByVal addr As UShort, ByVal dString As String)
         Dim c As NumericUpDown
-        Dim cnt As Integer = 0
         With array
             For t As Byte = 0 To NrOfControls - 1
                 c = CType(.Angle(t + 1), NumericUpDown)
@@ -59,7 +58,6 @@ Module device_mod
 
     Private Sub ShowRpmArray(ByVal array As ClassDrawIgnMap, ByVal NrOfControls As Integer, ByVal addr As UShort, ByVal dString As String)
         Dim c As NumericUpDown
-        Dim cnt As Integer = 0
         With array
             For t As Byte = 0 To NrOfControls - 1
                 c = CType(.Rpm(t + 1), NumericUpDown)
@@ -69,7 +67,6 @@ Module device_mod
     End Sub
 
     Sub ShowCalibration(ByVal dataString As String)
-        Dim cnt As Integer = 0
         Try
             With Form1
                 ' Offsets here are the addresses above doubled; for example, STATIC_ANGLE_ADDR
@@ -258,9 +255,7 @@ Module device_mod
 
     Function ReadPasswordFromAvr() As String
         Dim value As String = ""
-        Dim data As Byte = 0
 
-        value = ""
         AVR_SetAddress(PASSWORD_ADDR)
         ' Eight reads follow a single address set. Spaces padded by WritePasswordToAvr come back
         ' as part of the value.

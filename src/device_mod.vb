@@ -79,11 +79,10 @@ Module device_mod
                 .NrIgnPointsMap1.Value = ConvertStrToDec(dataString.Substring(48, 2))
                 .NrIgnPointsMap2.Value = ConvertStrToDec(dataString.Substring(50, 2))
 
-                ' 26 is ANGLE_ADDR and 56 is the start of map 2 angles; 86 is REV_ADDR and 116 is
-                ' the start of map 2 RPM.
-                ShowAngleArray(.Ign1Angle, 15, 26, dataString)
+                ' 56 (&H38) is the start of map 2 angles and 116 (&H74) the start of map 2 RPM.
+                ShowAngleArray(.Ign1Angle, 15, ANGLE_ADDR, dataString)
                 ShowAngleArray(.Ign2Angle, 15, 56, dataString)
-                ShowRpmArray(.Ign1Rpm, 15, 86, dataString)
+                ShowRpmArray(.Ign1Rpm, 15, REV_ADDR, dataString)
                 ShowRpmArray(.Ign2Rpm, 15, 116, dataString)
 
                 ' Advance is the only one-byte value read as signed, so it can be negative.

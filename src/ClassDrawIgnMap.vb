@@ -291,20 +291,16 @@ Public Class ClassDrawIgnMap
 
     Public Sub DrawPointLabel(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         For i = 0 To NrOfControls - 1
-            Dim num As New Label
-            ' This local txt hides the class-level txt collection, so the point numbers are not
-            ' stored there.
-            Dim txt As String = ""
-            num.Font = New System.Drawing.Font(0, 8)
-            num.Width = componentWidth
-            num.Height = 13
-            num.Left = left + (i * componentWidth)
-            num.Top = top
-            num.TextAlign = ContentAlignment.MiddleCenter
+            Dim lbl As New Label
+            lbl.Font = New System.Drawing.Font(0, 8)
+            lbl.Width = componentWidth
+            lbl.Height = 13
+            lbl.Left = left + (i * componentWidth)
+            lbl.Top = top
+            lbl.TextAlign = ContentAlignment.MiddleCenter
             ' Numbers count from 1, matching the 1-based collections.
-            txt = i + 1
-            num.Text = txt
-            forma.Controls.Add(num)  'Add control To form
+            lbl.Text = i + 1
+            forma.Controls.Add(lbl)  'Add control To form
         Next
 
     End Sub

@@ -15,7 +15,7 @@ Public Class ClassDrawIgnMap
     Public txt As New Collection 'Array of Label controls
     Public tpsPos As New Collection 'Array of Label controls
 
-    Public Sub DrawIgnAngle(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
+    Public Sub DrawIgnAngle(ByVal box As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         Dim lbl As Label
 
         For i = 0 To NrOfControls - 1
@@ -37,7 +37,7 @@ Public Class ClassDrawIgnMap
             num.BorderStyle = BorderStyle.None
             num.Value = 15
             Angle.Add(num)
-            forma.Controls.Add(num)  'Add control To form
+            box.Controls.Add(num)  'Add control To form
             ' The handler is attached after the start value is set, so building the row does not
             ' redraw the chart. Later edits, including values loaded from the unit, do redraw it.
             AddHandler num.ValueChanged, AddressOf Me.angleChange
@@ -54,10 +54,10 @@ Public Class ClassDrawIgnMap
         ' Only the "deg" label and the vertical TPS "%" label are kept in txt. The RPM, °C and ms
         ' labels are not stored anywhere.
         txt.Add(lbl)
-        forma.Controls.Add(lbl)  'Add label to form
+        box.Controls.Add(lbl)  'Add label to form
     End Sub
 
-    Public Sub DrawIgnRpm(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
+    Public Sub DrawIgnRpm(ByVal box As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         Dim lbl As Label
 
         For i = 0 To NrOfControls - 1
@@ -77,7 +77,7 @@ Public Class ClassDrawIgnMap
             ' would set a value out of range and throw.
             num.Value = 1000 + (i * 1000)
             Rpm.Add(num)
-            forma.Controls.Add(num)  'Add control To form
+            box.Controls.Add(num)  'Add control To form
             AddHandler num.ValueChanged, AddressOf Me.RpmChange
         Next
 
@@ -89,10 +89,10 @@ Public Class ClassDrawIgnMap
         lbl.Width = 35
         lbl.Height = 13
         lbl.Text = "RPM"
-        forma.Controls.Add(lbl)  'Add label to form
+        box.Controls.Add(lbl)  'Add label to form
     End Sub
 
-    Public Sub DrawIgnTps(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
+    Public Sub DrawIgnTps(ByVal box As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         Dim lbl As Label
         For i = 0 To NrOfControls - 1
             Dim num As New NumericUpDown
@@ -116,7 +116,7 @@ Public Class ClassDrawIgnMap
             If i = 3 Then num.Value = 50
             If i = 4 Then num.Value = 100
             Tps.Add(num)
-            forma.Controls.Add(num)  'Add control To form
+            box.Controls.Add(num)  'Add control To form
 
             Dim lblPos As New Label
             ' Letters are placed from the top down, A first. Labels beyond the fifth are left
@@ -132,7 +132,7 @@ Public Class ClassDrawIgnMap
             If i = 3 Then lblPos.Text = "D"
             If i = 4 Then lblPos.Text = "E"
             tpsPos.Add(lblPos)
-            forma.Controls.Add(lblPos)  'Add label to form
+            box.Controls.Add(lblPos)  'Add label to form
         Next
 
         'ADD LABEL %
@@ -144,10 +144,10 @@ Public Class ClassDrawIgnMap
         lbl.Height = 13
         lbl.Text = "TPS[%]"
         txt.Add(lbl)
-        forma.Controls.Add(lbl)  'Add label to form
+        box.Controls.Add(lbl)  'Add label to form
     End Sub
 
-    Public Sub DrawHorizontalTps(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
+    Public Sub DrawHorizontalTps(ByVal box As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         Dim lbl As Label
         For i = 0 To NrOfControls - 1
             Dim num As New NumericUpDown
@@ -167,7 +167,7 @@ Public Class ClassDrawIgnMap
             If i = 3 Then num.Value = 50
             If i = 4 Then num.Value = 100
             Tps.Add(num)
-            forma.Controls.Add(num)  'Add control To form
+            box.Controls.Add(num)  'Add control To form
         Next
 
         'ADD LABEL %
@@ -178,10 +178,10 @@ Public Class ClassDrawIgnMap
         lbl.Width = 50
         lbl.Height = 13
         lbl.Text = "TPS[%]"
-        forma.Controls.Add(lbl)  'Add label to form
+        box.Controls.Add(lbl)  'Add label to form
     End Sub
 
-    Public Sub DrawTpsBox(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
+    Public Sub DrawTpsBox(ByVal box As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         Dim lbl As Label
         For i = 0 To NrOfControls - 1
             Dim num As New NumericUpDown
@@ -205,7 +205,7 @@ Public Class ClassDrawIgnMap
             num.Enabled = False
             num.Controls(0).Hide()
             Tps.Add(num)
-            forma.Controls.Add(num)  'Add control To form
+            box.Controls.Add(num)  'Add control To form
         Next
 
         'ADD LABEL %
@@ -218,10 +218,10 @@ Public Class ClassDrawIgnMap
         lbl.Width = 50
         lbl.Height = 13
         lbl.Text = "TPS[%]"
-        forma.Controls.Add(lbl)  'Add label to form
+        box.Controls.Add(lbl)  'Add label to form
     End Sub
 
-    Public Sub DrawTemp(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
+    Public Sub DrawTemp(ByVal box As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         Dim lbl As Label
         For i = 0 To NrOfControls - 1
             Dim num As New NumericUpDown
@@ -245,7 +245,7 @@ Public Class ClassDrawIgnMap
             If i = 6 Then num.Value = 70
             If i = 7 Then num.Value = 100
             Temp.Add(num)
-            forma.Controls.Add(num)  'Add control To form
+            box.Controls.Add(num)  'Add control To form
         Next
 
         'ADD LABEL °C
@@ -256,10 +256,10 @@ Public Class ClassDrawIgnMap
         lbl.Width = 35
         lbl.Height = 13
         lbl.Text = "°C"
-        forma.Controls.Add(lbl)  'Add label to form
+        box.Controls.Add(lbl)  'Add label to form
     End Sub
 
-    Public Sub DrawOil(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
+    Public Sub DrawOil(ByVal box As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         Dim lbl As Label
         For i = 0 To NrOfControls - 1
             Dim num As New NumericUpDown
@@ -275,7 +275,7 @@ Public Class ClassDrawIgnMap
             num.BorderStyle = BorderStyle.None
             num.Value = 2000
             Oil.Add(num)
-            forma.Controls.Add(num)  'Add control To form
+            box.Controls.Add(num)  'Add control To form
         Next
 
         'ADD LABEL ms
@@ -286,10 +286,10 @@ Public Class ClassDrawIgnMap
         lbl.Width = 35
         lbl.Height = 13
         lbl.Text = "ms"
-        forma.Controls.Add(lbl)  'Add label to form
+        box.Controls.Add(lbl)  'Add label to form
     End Sub
 
-    Public Sub DrawPointLabel(ByVal forma As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
+    Public Sub DrawPointLabel(ByVal box As GroupBox, ByVal left As Integer, ByVal top As Integer, ByVal NrOfControls As Integer)
         For i = 0 To NrOfControls - 1
             Dim lbl As New Label
             lbl.Font = New System.Drawing.Font(0, 8)
@@ -300,7 +300,7 @@ Public Class ClassDrawIgnMap
             lbl.TextAlign = ContentAlignment.MiddleCenter
             ' Numbers count from 1, matching the 1-based collections.
             lbl.Text = i + 1
-            forma.Controls.Add(lbl)  'Add control To form
+            box.Controls.Add(lbl)  'Add control To form
         Next
 
     End Sub
